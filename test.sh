@@ -1,0 +1,6 @@
+#!/usr/bin/env bash
+# Builds every part and runs all tests under Mono and Xvfb.
+set -euo pipefail
+cd "$(dirname "$0")"
+. stubs/setup.sh
+xvfb-run -a -s "-screen 0 1024x768x24" dotnet test BRAVATRA.slnx
