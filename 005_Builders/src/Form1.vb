@@ -66,6 +66,12 @@ Public Class Form1
 
         Try
             SerialPort1.Open()
+            ' Mono never raises DataReceived: there a thread hands the waiting data to its handler.
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then
+                Dim poll As New Threading.Thread(AddressOf PollSerialPort)
+                poll.IsBackground = True
+                poll.Start()
+            End If
             Label4.Text = "Serialport open"
             Label4.BackColor = Color.ForestGreen
             Form2.Show()
@@ -88,6 +94,19 @@ Public Class Form1
             Me.Invoke(Sub() ReceivedText(text))
         Catch ex As Exception
 
+        End Try
+    End Sub
+
+    Private Sub PollSerialPort()
+        Try
+            Do While SerialPort1.IsOpen
+                If SerialPort1.BytesToRead > 0 Then
+                    SerialPort1_DataReceived(SerialPort1, Nothing)
+                Else
+                    Threading.Thread.Sleep(50)
+                End If
+            Loop
+        Catch ex As Exception
         End Try
     End Sub
 

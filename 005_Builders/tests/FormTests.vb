@@ -1,7 +1,10 @@
 Public Class StartTests
     <Fact>
     Public Sub Form1LoadsWith9600EightBitsOneStopBitAndPortClosed()
-        OnUi(Sub() My.MyProject.Forms.Form1.Show())
+        OnUi(Sub()
+                 My.MyProject.Forms.Form1 = Nothing
+                 My.MyProject.Forms.Form1.Show()
+             End Sub)
         Dim settings = OnUi(Function()
                                 Dim form = My.MyProject.Forms.Form1
                                 Return {form.ComboBoxBaudRate.Text, form.ComboBoxBits.Text, form.ComboBoxStop.Text, form.Label4.Text}
@@ -13,7 +16,7 @@ Public Class StartTests
     Public Sub AltMOnForm2OpensForm5()
         OnUi(Sub()
                  My.MyProject.Forms.Form2.Show()
-                 My.MyProject.Forms.Form2.Activate()
+                 My.MyProject.Forms.Form2.ButtonGetData.Focus()
              End Sub)
         Dim window = OnUi(Function() My.MyProject.Forms.Form2.Handle).ToString()
         Diagnostics.Process.Start("xdotool", "windowfocus --sync " & window & " key alt+m").WaitForExit()

@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Runs the program's forms on one thread with a message loop, as the program itself does: the
 ' default instances of My.Forms belong to the thread that first asks for them.
 Friend Module Ui
