@@ -63,7 +63,8 @@ Public Class Form2
     End Sub
 
     Private Sub MainWindow_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
-        Application.Exit()
+        ' Application.Exit closes this form too; Mono, unlike .NET, would then call it again without end.
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub
 
 End Class
