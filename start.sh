@@ -1,9 +1,21 @@
 #!/usr/bin/env bash
-# Builds and starts the BRAVATRA-1a Configurator with its stand-ins, on the display in DISPLAY or
-# under Xvfb. The device stand-in answers on /dev/ttyUSB0 (BRAVATRA_PORT picks another path).
+# bash start.sh: builds and starts the BRAVATRA-1a Configurator with its stand-ins, on the display in
+# DISPLAY or under Xvfb. The device stand-in answers on /dev/ttyUSB0 (BRAVATRA_PORT picks another
+# path); BRAVATRA_OFFER=101 makes the update site offer version 101.
+# bash start.sh wrapper [ARGUMENTS]: builds Q05BravatraWrapper, puts the device-bridge stand-in
+# beside it as bravatra-real.exe and runs it with the arguments given, if any.
 set -euo pipefail
 cd "$(dirname "$0")"
 . stubs/setup.sh
+if [ "${1:-}" = wrapper ]; then
+  shift
+  dotnet build 005_Builders/Q05BravatraWrapper >&2
+  wrapper=005_Builders/Q05BravatraWrapper/bin/Debug/net48
+  cp stubs/bravatra-real.exe "$wrapper/bravatra-real.exe"
+  [ $# -eq 0 ] || exec mono "$wrapper/Q05BravatraWrapper.exe" "$@"
+  exit 0
+fi
+start_standins
 dotnet build 005_Builders/src/App.vbproj
 cd 005_Builders/src/bin/Debug/net48
 run=(env LD_PRELOAD="$stubs/bin/ptymodem.so" mono App.exe)
