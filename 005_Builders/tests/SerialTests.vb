@@ -49,6 +49,20 @@ Public Class SerialTests
     End Sub
 
     <Fact>
+    Public Sub ResearchPortsListsThePortsAgain()
+        Dim ports = OnUi(Function()
+                             With My.MyProject.Forms.Form1
+                                 .Show()
+                                 .ComboBoxComPort.Items.Add("/dev/ttyUSB9")
+                                 .Button3.PerformClick()
+                                 Return .ComboBoxComPort.Items.Cast(Of String)().ToArray()
+                             End With
+                         End Function)
+        Assert.Contains(DevicePort, ports)
+        Assert.DoesNotContain("/dev/ttyUSB9", ports)
+    End Sub
+
+    <Fact>
     Public Sub GetDataFillsForm2AndForm4FromTheDevice()
         EnsureOpen()
         Post(Sub() My.MyProject.Forms.Form2.ButtonGetData.PerformClick())
