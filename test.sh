@@ -4,4 +4,4 @@ set -euo pipefail
 cd "$(dirname "$0")"
 . stubs/setup.sh
 start_standins
-xvfb-run -a -s "-screen 0 1024x768x24" env LD_PRELOAD="$stubs/bin/ptymodem.so" dotnet test BRAVATRA.slnx
+xvfb-run -a -s "-screen 0 1024x768x24" env LD_PRELOAD="$stubs/bin/ptymodem.so" dotnet test -m:1 BRAVATRA.slnx

@@ -23,6 +23,7 @@ Public Class Form1
     Dim Progress As Integer = 0
     Dim LocalPath As String = Application.StartupPath
     Dim Setuppath As String
+    Dim Poll As Threading.Thread
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         If My.Computer.FileSystem.DirectoryExists(LocalPath + "/updates") = False Then
@@ -67,10 +68,10 @@ Public Class Form1
         Try
             SerialPort1.Open()
             ' Mono never raises DataReceived: there a thread hands the waiting data to its handler.
-            If Type.GetType("Mono.Runtime") IsNot Nothing Then
-                Dim poll As New Threading.Thread(AddressOf PollSerialPort)
-                poll.IsBackground = True
-                poll.Start()
+            If Poll Is Nothing AndAlso Type.GetType("Mono.Runtime") IsNot Nothing Then
+                Poll = New Threading.Thread(AddressOf PollSerialPort)
+                Poll.IsBackground = True
+                Poll.Start()
             End If
             Label4.Text = "Serialport open"
             Label4.BackColor = Color.ForestGreen
@@ -98,16 +99,16 @@ Public Class Form1
     End Sub
 
     Private Sub PollSerialPort()
-        Try
-            Do While SerialPort1.IsOpen
-                If SerialPort1.BytesToRead > 0 Then
+        Do Until IsDisposed
+            Try
+                If SerialPort1.IsOpen AndAlso SerialPort1.BytesToRead > 0 Then
                     SerialPort1_DataReceived(SerialPort1, Nothing)
                 Else
                     Threading.Thread.Sleep(50)
                 End If
-            Loop
-        Catch ex As Exception
-        End Try
+            Catch ex As Exception
+            End Try
+        Loop
     End Sub
 
     Private Sub ReceivedText(ByVal [text] As String)
