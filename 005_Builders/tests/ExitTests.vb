@@ -25,8 +25,20 @@ Public Class ExitTests
         Return Nothing
     End Function
 
+    ' The centre of a control in its window, read from this process's own copy of the form.
+    Private Shared Function Centre(find As Func(Of Control)) As String
+        Return OnUi(Function()
+                        Dim control = find()
+                        control.FindForm().Show()
+                        Return (control.Left + control.Width \ 2) & " " & (control.Top + control.Height \ 2)
+                    End Function)
+    End Function
+
     <Fact>
     Public Sub ExitOnForm2EndsTheProgram()
+        Dim portList = Centre(Function() My.MyProject.Forms.Form1.ComboBoxComPort)
+        Dim openConnection = Centre(Function() My.MyProject.Forms.Form1.Button1)
+        Dim exitButton = Centre(Function() My.MyProject.Forms.Form2.ButtonClose)
         Dim before = VisibleWindows()
         Dim info As New Diagnostics.ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "App.exe") & """")
         info.UseShellExecute = False
@@ -34,10 +46,10 @@ Public Class ExitTests
             Try
                 Dim form1 = WaitForWindow(before, Nothing)
                 ' The port list, /dev/ttyUSB0 below /dev/ttyS0, then "Open connection".
-                Xdotool("windowfocus --sync " & form1 & " mousemove --window " & form1 & " 64 68 click 1 sleep 0.5 key Down Return sleep 0.5 mousemove --window " & form1 & " 125 223 click 1")
+                Xdotool("windowfocus --sync " & form1 & " mousemove --window " & form1 & " " & portList & " click 1 sleep 0.5 key Down Return sleep 0.5 mousemove --window " & form1 & " " & openConnection & " click 1")
                 Dim form2 = WaitForWindow(before, form1)
                 Assert.NotNull(form2)
-                Xdotool("mousemove --window " & form2 & " 290 247 click 1")
+                Xdotool("mousemove --window " & form2 & " " & exitButton & " click 1")
                 Assert.True(program.WaitForExit(15000))
                 Assert.Equal(0, program.ExitCode)
             Finally
