@@ -44,16 +44,18 @@ Friend Module Ui
         Return False
     End Function
 
-    ' Waits for a message box with this caption, closes it and says whether one came.
+    ' Waits for a message box with this caption and closes it, then waits until the call that showed
+    ' it has returned (no ShowDialog left on the UI thread's stack), as it has before a user clicks on.
     Function DismissMessageBox(caption As String) As Boolean
-        Return WaitFor(Function()
-                           For Each form As Form In Application.OpenForms
-                               If form.Text = caption AndAlso form.Modal Then
-                                   form.Close()
-                                   Return True
-                               End If
-                           Next
-                           Return False
-                       End Function)
+        Dim closed = WaitFor(Function()
+                                 For Each form As Form In Application.OpenForms
+                                     If form.Text = caption AndAlso form.Modal Then
+                                         form.Close()
+                                         Return True
+                                     End If
+                                 Next
+                                 Return False
+                             End Function)
+        Return closed AndAlso WaitFor(Function() Not New Diagnostics.StackTrace().GetFrames().Any(Function(frame) frame.GetMethod().Name = "ShowDialog"))
     End Function
 End Module
