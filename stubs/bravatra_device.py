@@ -91,8 +91,9 @@ class Device:
     def report(self):
         now = self.now()
         switch_on, switch_off = self.programme(now)
-        past = [event for event in self.events(now) if event[0] <= now]
-        ahead = [event for event in self.events(now) if event[0] > now]
+        events = self.events(now)
+        past = [event for event in events if event[0] <= now]
+        ahead = [event for event in events if event[0] > now]
         state = past[-1][1] == ON if past else False
         reset = now - datetime.timedelta(seconds=int(time.monotonic() - self.started))
         names = ["Mon", "Tue", "Wed", "Thu", "Fri", "Sat", "Sun"]
