@@ -18,8 +18,10 @@ internal static class Program
             new MemberItemInfo("Properties", new MemberItemInfo("Text")));
         MemberItemInfo ns = new MemberItemInfo("BRAVATRA.Factories",
             new MemberItemInfo("Classes", type), new MemberItemInfo("Enumerations", new MemberItemInfo("BuildMode")));
-        Print(ns.Name, new NamespaceMemberItems(ns).GetAllCategory(), new NamespaceMemberItems(ns).GetMembers);
-        Print(type.Name, new TypeMemberItems(type).GetAllCategory(), new TypeMemberItems(type).GetMembers);
+        NamespaceMemberItems namespaceItems = new NamespaceMemberItems(ns);
+        Print(ns.Name, namespaceItems.GetAllCategory(), namespaceItems.GetMembers);
+        TypeMemberItems typeItems = new TypeMemberItems(type);
+        Print(type.Name, typeItems.GetAllCategory(), typeItems.GetMembers);
     }
 
     private static void Print(string name, string[] categories, Func<string, MemberItemInfo[]> getMembers)
