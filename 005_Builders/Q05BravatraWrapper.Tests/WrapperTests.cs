@@ -15,7 +15,7 @@ public class WrapperTests
         public string[] Calls;
     }
 
-    private static Run Wrapper(string expectedSerial, string devices, string arguments)
+    private static Run Wrapper(string expectedSerial, string devices, string arguments, string server = "")
     {
         string calls = Path.GetTempFileName();
         ProcessStartInfo info = new ProcessStartInfo("mono",
@@ -26,6 +26,7 @@ public class WrapperTests
         info.EnvironmentVariables["Q05_EXPECTED_SERIAL"] = expectedSerial;
         info.EnvironmentVariables["BRAVATRA_DEVICES"] = devices;
         info.EnvironmentVariables["BRAVATRA_CALLS"] = calls;
+        info.EnvironmentVariables["BRAVATRA_SERVER"] = server;
         using (Process process = Process.Start(info))
         {
             Run run = new Run();
@@ -71,6 +72,18 @@ public class WrapperTests
         Assert.Equal(1, run.ExitCode);
         Assert.Equal(Refused, run.Error.Trim());
         Assert.DoesNotContain(run.Calls, call => !call.EndsWith("get-serialno"));
+    }
+
+    [Fact]
+    public void AServerKeepingTheIdentityQueryOpenEndsInTheTimeoutNotAHang()
+    {
+        string server = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString());
+        Stopwatch watch = Stopwatch.StartNew();
+        Run run = Wrapper("Q05A", "Q05A device usb", "shell ls", server);
+        File.Delete(server);
+        Assert.Equal(1, run.ExitCode);
+        Assert.Equal(new[] { "-d get-serialno" }, run.Calls);
+        Assert.InRange(watch.Elapsed.TotalSeconds, 0, 18);
     }
 
     [Fact]

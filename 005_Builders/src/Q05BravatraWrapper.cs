@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.Diagnostics;
 using System.IO;
 using System.Text;
+using System.Threading.Tasks;
 
 internal class Q05BravatraWrapper
 {
@@ -67,13 +68,15 @@ internal class Q05BravatraWrapper
         {
             process.StartInfo = info;
             process.Start();
-            // Both streams are read to the end before waiting, because a full, unread pipe would
-            // block the child and the wait would never finish.
-            string output = process.StandardOutput.ReadToEnd();
-            process.StandardError.ReadToEnd();
+            // Both streams are read while waiting, because a full, unread pipe would block the
+            // child and the wait would never finish. The output gets its own limit, because a
+            // background server that the child starts can keep the pipe open after it exits.
+            Task<string> output = process.StandardOutput.ReadToEndAsync();
+            process.StandardError.ReadToEndAsync();
             if (!process.WaitForExit(10000)) { process.Kill(); throw new Exception("USB query timed out"); }
             if (process.ExitCode != 0) { throw new Exception("USB device identity unavailable"); }
-            return output;
+            if (!output.Wait(10000)) { throw new Exception("USB query timed out"); }
+            return output.Result;
         }
     }
 
