@@ -48,7 +48,11 @@ namespace PRIDEBEX.Builders
         {
             // The trailing separator stops "C:\docs2\a.png" from passing as inside "C:\docs".
             string root = System.IO.Path.GetFullPath(baseDirectory + "\\");
-            string full = System.IO.Path.GetFullPath(baseDirectory + "\\" + relativePath);
+            // A web address or other src with a colon inside has no full path here, so it is
+            // taken as outside the folder.
+            string full;
+            try { full = System.IO.Path.GetFullPath(baseDirectory + "\\" + relativePath); }
+            catch (System.NotSupportedException) { return false; }
             return full.StartsWith(root, System.StringComparison.OrdinalIgnoreCase);
         }
     }

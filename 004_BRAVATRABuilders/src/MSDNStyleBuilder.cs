@@ -50,8 +50,11 @@ namespace BRAVATRA.Builders
                 root += Path.DirectorySeparatorChar;
             }
             // GetFullPath resolves "..", so a src climbing out of the folder fails the prefix
-            // test.
-            string full = Path.GetFullPath(folder + "\\" + relativePath);
+            // test. A web address or other src with a colon inside has no full path here, so it
+            // is taken as outside the folder.
+            string full;
+            try { full = Path.GetFullPath(folder + "\\" + relativePath); }
+            catch (NotSupportedException) { return false; }
             return full.StartsWith(root, StringComparison.OrdinalIgnoreCase);
         }
     }
