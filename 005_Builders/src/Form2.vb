@@ -46,7 +46,7 @@ Public Class Form2
 
 
     ' open Form5 on Alt+M
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub Form2_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
 
         If e.Alt = True Then
 
@@ -62,7 +62,7 @@ Public Class Form2
 
     End Sub
 
-    Private Sub MainWindow_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub Form2_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         ' Application.Exit closes this form too; Mono, unlike .NET, would then call it again without end.
         If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
     End Sub

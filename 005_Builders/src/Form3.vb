@@ -110,7 +110,7 @@ Public Class Form3
         Me.Close()
     End Sub
 
-    Private Sub MainWindow_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Private Sub Form3_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
 
     End Sub
