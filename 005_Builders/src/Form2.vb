@@ -1,7 +1,7 @@
 Public Class Form2
 
     ' key sequences
-    Const Alt_X = &H40000 Or Keys.X
+    Const Alt_X = Keys.Alt Or Keys.X
 
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -32,7 +32,7 @@ Public Class Form2
 
     Private Sub ButtonGetData_Click(sender As Object, e As EventArgs) Handles ButtonGetData.Click
         ' The command ends with CR LF; Write throws if Form1's port is not open.
-        Form1.SerialPort1.Write("GD" & Chr(13) & Chr(10))
+        Form1.SerialPort1.Write("GD" & vbCrLf)
         Form4.Show()
     End Sub
 
