@@ -5,11 +5,11 @@ namespace BRAVATRA.Factories
 {
     public class NamespaceMemberItems
     {
-        private MemberItemInfo _typeInfo = null;
+        private MemberItemInfo _namespaceInfo = null;
 
-        public NamespaceMemberItems(MemberItemInfo typeInfo)
+        public NamespaceMemberItems(MemberItemInfo namespaceInfo)
         {
-            _typeInfo = typeInfo;
+            _namespaceInfo = namespaceInfo;
         }
 
         /// <summary>
@@ -18,9 +18,9 @@ namespace BRAVATRA.Factories
         /// </summary>
         public MemberItemInfo[] GetMembers(string category)
         {
-            MemberItemInfo esiItem = _typeInfo.Find(category);
-            if (esiItem != null)
-                return esiItem.GetAllSubItem();
+            MemberItemInfo categoryItem = _namespaceInfo.Find(category);
+            if (categoryItem != null)
+                return categoryItem.GetAllSubItem();
             else
                 return null;
         }
@@ -31,7 +31,7 @@ namespace BRAVATRA.Factories
         public string[] GetAllCategory()
         {
             List<string> items = new List<string>();
-            foreach (MemberItemInfo info in _typeInfo.GetSubItemsCollection())
+            foreach (MemberItemInfo info in _namespaceInfo.GetSubItemsCollection())
             {
                 items.Add(info.Name);
             }

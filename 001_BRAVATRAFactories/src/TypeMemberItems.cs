@@ -17,9 +17,9 @@ namespace BRAVATRA.Factories
         /// </summary>
         public MemberItemInfo[] GetMembers(string category)
         {
-            MemberItemInfo esiItem = _typeInfo.Find(category);
-            if (esiItem != null)
-                return esiItem.GetAllSubItem();
+            MemberItemInfo categoryItem = _typeInfo.Find(category);
+            if (categoryItem != null)
+                return categoryItem.GetAllSubItem();
             else
                 return null;
         }
