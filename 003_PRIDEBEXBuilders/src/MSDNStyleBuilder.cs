@@ -18,17 +18,17 @@ namespace PRIDEBEX.Builders
                 case "img":
                     {                        
                         System.Text.StringBuilder sb = new System.Text.StringBuilder();
-                        string _img =elem.GetAttribute("src");
+                        string srcFile =elem.GetAttribute("src");
                         // The src value must resolve inside both the source folder and the output
                         // folder. A path such as "..\x.png" fails this check, so nothing is
                         // copied, but the tag is still emitted.
-                        if (!string.IsNullOrEmpty(_img) && IsWithinDirectory(xmlFile, _img) && IsWithinDirectory(HtmlFileDirectory, _img))
+                        if (!string.IsNullOrEmpty(srcFile) && IsWithinDirectory(xmlFile, srcFile) && IsWithinDirectory(HtmlFileDirectory, srcFile))
                         {
                             try
                             {
                                 // Passing true overwrites any image of the same name already in
                                 // the output folder.
-                                Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(xmlFile + "\\" + _img, HtmlFileDirectory + "\\" + _img, true);
+                                Microsoft.VisualBasic.FileIO.FileSystem.CopyFile(xmlFile + "\\" + srcFile, HtmlFileDirectory + "\\" + srcFile, true);
                             }
                             finally 
                             {
