@@ -9,14 +9,14 @@ cd "$(dirname "$0")"
 . stubs/setup.sh
 if [ "${1:-}" = wrapper ]; then
   shift
-  dotnet build 005_Builders/Q05BravatraWrapper >&2
-  wrapper=005_Builders/Q05BravatraWrapper/bin/Debug/net48
+  dotnet build Q05BravatraWrapper/src >&2
+  wrapper=Q05BravatraWrapper/src/bin/Debug/net48
   cp stubs/bravatra-real.exe "$wrapper/bravatra-real.exe"
   [ $# -eq 0 ] || exec mono "$wrapper/Q05BravatraWrapper.exe" "$@"
   exit 0
 fi
 start_standins
-dotnet build 005_Builders/src/App.vbproj
-cd 005_Builders/src/bin/Debug/net48
+dotnet build App/src/App.vbproj
+cd App/src/bin/Debug/net48
 run=(env LD_PRELOAD="$stubs/bin/ptymodem.so" mono App.exe)
 if [ -n "${DISPLAY:-}" ]; then "${run[@]}"; else xvfb-run -a -s "-screen 0 1024x768x24" "${run[@]}"; fi
